@@ -30,6 +30,19 @@ public enum SPORTS
     FS_CRICKET = 6
 }
 
+public enum GAME
+{
+}
+
+public enum CamState
+{
+    Ready
+}
+
+public enum PLAYERPROFILETYPE
+{
+}
+
 namespace FSCoreClientLegacyQuarinix
 {
     public partial class FSCoreClientWrapper
@@ -518,6 +531,18 @@ namespace FSCoreClientLegacyQuarinix
                     }
                 }
             }
+        }
+
+        /// <summary>
+        /// Stores the shot and caches its speed and angles for GetSpeed, GetHAngle and GetVAngle.
+        /// </summary>
+        private void OnShotMessageReceived(object sender, ReceivedShotMessageEventArgs e)
+        {
+            _client.LogMessage($"OnShotMessageReceived: {e}");
+            _ballSpeed = e.Shot.Speed;
+            _horizontalAngle = e.Shot.HorizontalAngle;
+            _verticalAngle = e.Shot.VerticalAngle;
+            _lastShot = e.Shot;
         }
 
         private void OnShotUpdateMessageReceived(object sender, ReceivedShotMessageEventArgs e)
