@@ -2,10 +2,11 @@ Imports System.Runtime.InteropServices
 Imports System.Text
 
 Module AppUtils
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileString" (ByVal section As String, ByVal key As String, ByVal value As String, ByVal fileName As String) As Boolean
+    ' The strings go as plain wide strings, so that a Nothing argument reaches the API as NULL.
+    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileString" (<MarshalAs(UnmanagedType.LPWStr)> ByVal section As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal key As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal value As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal fileName As String) As Boolean
 
 
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileString" (ByVal section As String, ByVal key As String, ByVal defaultValue As String, ByVal result As StringBuilder, ByVal size As Integer, ByVal fileName As String) As Integer
+    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileString" (<MarshalAs(UnmanagedType.LPWStr)> ByVal section As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal key As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal defaultValue As String, ByVal result As StringBuilder, ByVal size As Integer, <MarshalAs(UnmanagedType.LPWStr)> ByVal fileName As String) As Integer
 
     ''' <summary>
     ''' Collects every character that IsNumeric accepts, wherever it sits, so "a1b2" gives 12.

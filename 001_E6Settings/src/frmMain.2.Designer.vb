@@ -1,7 +1,6 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents button16 As System.Windows.Forms.Button
     Friend WithEvents button17 As System.Windows.Forms.Button
     Friend WithEvents button18 As System.Windows.Forms.Button
     Friend WithEvents button19 As System.Windows.Forms.Button
@@ -13,60 +12,60 @@ Partial Class frmMain
     Friend WithEvents button25 As System.Windows.Forms.Button
     Friend WithEvents button26 As System.Windows.Forms.Button
     Friend WithEvents button27 As System.Windows.Forms.Button
-    Friend WithEvents button28 As System.Windows.Forms.Button
-    Friend WithEvents trackBar21 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar22 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetClickButton13 As System.Windows.Forms.Button
+    Friend WithEvents GetSliderControl01 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl02 As TrackBarGUI.TrackBarGUI
     Friend WithEvents button29 As System.Windows.Forms.Button
     Friend WithEvents button30 As System.Windows.Forms.Button
     Friend WithEvents groupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents button31 As System.Windows.Forms.Button
-    Friend WithEvents trackBar23 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar24 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar25 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar26 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl03 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl04 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud2_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl06 As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox15 As System.Windows.Forms.GroupBox
     Friend WithEvents button32 As System.Windows.Forms.Button
-    Friend WithEvents trackBar27 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar28 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar29 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar30 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl07 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl08 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud3_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl10 As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox16 As System.Windows.Forms.GroupBox
     Friend WithEvents button33 As System.Windows.Forms.Button
-    Friend WithEvents trackBar31 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar32 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar33 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar34 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl11 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl12 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl13 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl14 As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox17 As System.Windows.Forms.GroupBox
     Friend WithEvents button34 As System.Windows.Forms.Button
-    Friend WithEvents trackBar35 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar36 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar37 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar38 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl15 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl16 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl17 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl18 As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox18 As System.Windows.Forms.GroupBox
     Friend WithEvents button35 As System.Windows.Forms.Button
-    Friend WithEvents trackBar39 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar40 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar41 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar42 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl19 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud6_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl21 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl22 As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox19 As System.Windows.Forms.GroupBox
     Friend WithEvents button36 As System.Windows.Forms.Button
-    Friend WithEvents trackBar43 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar44 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar45 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar46 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl23 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl24 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl25 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud7_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox20 As System.Windows.Forms.GroupBox
     Friend WithEvents button37 As System.Windows.Forms.Button
-    Friend WithEvents trackBar47 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar48 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar49 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar50 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl27 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl28 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl29 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud8_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox21 As System.Windows.Forms.GroupBox
     Friend WithEvents button38 As System.Windows.Forms.Button
-    Friend WithEvents trackBar51 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar52 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar53 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents trackBar54 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl31 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl32 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl33 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud9_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox22 As System.Windows.Forms.GroupBox
     Friend WithEvents button39 As System.Windows.Forms.Button
-    Friend WithEvents trackBar55 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents GetSliderControl35 As TrackBarGUI.TrackBarGUI
 End Class

@@ -10,13 +10,13 @@ Partial Public Class frmMain
     Friend WithEvents ActionButton01 As System.Windows.Forms.Button
     Friend WithEvents ParameterTrackBar04 As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar05 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar06 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud11_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar07 As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup02 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton02 As System.Windows.Forms.Button
     Friend WithEvents ParameterTrackBar08 As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar09 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar10 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud12_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar11 As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup03 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton03 As System.Windows.Forms.Button
@@ -34,14 +34,14 @@ Partial Public Class frmMain
     Friend WithEvents ActionButton05 As System.Windows.Forms.Button
     Friend WithEvents ParameterTrackBar20 As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar21 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar22 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud18_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar23 As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup06 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton06 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar24 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud17_y As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar25 As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar26 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar27 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud17_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup07 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton07 As System.Windows.Forms.Button
     Friend WithEvents ParameterTrackBar28 As TrackBarGUI.TrackBarGUI
@@ -51,12 +51,12 @@ Partial Public Class frmMain
     Friend WithEvents SectionGroup08 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton08 As System.Windows.Forms.Button
     Friend WithEvents ParameterTrackBar32 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar33 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud15_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar34 As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar35 As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup09 As System.Windows.Forms.GroupBox
     Friend WithEvents ParameterTrackBar36 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar37 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud19_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents ParameterTrackBar38 As TrackBarGUI.TrackBarGUI
     Friend WithEvents CaptionLabel01 As System.Windows.Forms.Label
     Friend WithEvents ParameterTrackBar39 As TrackBarGUI.TrackBarGUI

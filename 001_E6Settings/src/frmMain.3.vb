@@ -98,7 +98,9 @@ Partial Public Class frmMain
         _primaryFilePath = Path.Combine(_appDataFolder, StringDecoder.ea(2043692764))
         ' The config file sits in the shared folder, not the app folder.
         _configFilePath = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692788))
-        InitializeComponent()
+        ' The settings XML that the gate, the lock and the activation check read.
+        _settingsFolder = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692774))
+        LoadSettingsOnStartup()
         RefreshFileState()
         OnSectionSelected(FormControl08(), Nothing)
         OnSectionMenuClicked(GetClickButton13(), Nothing)

@@ -6,7 +6,7 @@ Partial Public Class frmMain
     ''' visible state. It then binds every offset control to its range and stored value before the
     ''' user can change anything.
     ''' </summary>
-    Private Sub LoadSettingsOnStartup() Handles MyBase.Load
+    Private Sub LoadSettingsOnStartup()
 
         'set double buffering for smooth scrolling
         DoubleBuffered = True

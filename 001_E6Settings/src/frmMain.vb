@@ -157,6 +157,57 @@ Partial Class frmMain
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Reloads every option control from its file, clears the pending changes and stores the write
+    ''' times that CheckFilesChanged compares.
+    ''' </summary>
+    Private Sub RefreshFileState()
+        For Each slider In OptionSliders()
+            slider.ReloadINI()
+        Next
+        ImageOptionGUI.ImageOptionGUI.Changes.Clear()
+        OptionGUI.OptionGUI.Changes.Clear()
+        PicSelectGUI.PicSelectGUI.Changes.Clear()
+        TrackBarGUI.TrackBarGUI.Changes.Clear()
+        OptionSliderGUI.OptionSliderGUI.Changes.Clear()
+        _extraChanges.Clear()
+        _primaryLastWrite = System.IO.File.GetLastWriteTime(_primaryFilePath)
+        _dateStamp01 = System.IO.File.GetLastWriteTime(_configFilePath)
+        _dateStamp02 = System.IO.File.GetLastWriteTime(_settingsFolder)
+    End Sub
+
+    Private Function OptionSliders() As IEnumerable(Of TrackBarGUI.TrackBarGUI)
+        Dim found As New List(Of Control)
+        AppUtils.CollectOptionControls(Me, found, True)
+        Return found.OfType(Of TrackBarGUI.TrackBarGUI)()
+    End Function
+
+    ''' <summary>
+    ''' The Save button: writes every pending value to its file, then reloads.
+    ''' </summary>
+    Private Sub SaveChanges(ByVal sender As Object, ByVal e As EventArgs) Handles FormControl03.Click
+        For Each slider In OptionSliders()
+            slider.SaveINI()
+        Next
+        RefreshFileState()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the page of the section button clicked and hides the other pages.
+    ''' </summary>
+    Private Sub OnSectionSelected(ByVal sender As Object, ByVal e As EventArgs) Handles FormControl06.Click, FormControl07.Click, FormControl08.Click, FormControl09.Click, FormControl10.Click
+        For Each button As Control In FormControl05.Controls
+            CType(button.Tag, Control).Visible = button Is sender
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Brings the group box of the menu button clicked into view.
+    ''' </summary>
+    Private Sub OnSectionMenuClicked(ByVal sender As Object, ByVal e As EventArgs)
+        _splitContainer01.Panel2.ScrollControlIntoView(CType(sender.Tag, Control))
+    End Sub
 #End Region
 
 #Region " Form Component Designers "
