@@ -101,27 +101,19 @@ Partial Class frmMain
         FormControl13 = Make(Of GroupBox)("FormControl13")
         FormControl14 = Make(Of GroupBox)("FormControl14")
         FormControl40 = Make(Of GroupBox)("FormControl40")
-        ' Each section button carries the page that it shows.
         FormControl06 = Make(Of Button)("FormControl06")
-        FormControl06.Tag = FormControl11
-        FormControl06.Dock = DockStyle.Fill
-        FormControl05.Controls.Add(FormControl06)
         FormControl07 = Make(Of Button)("FormControl07")
-        FormControl07.Tag = FormControl12
-        FormControl07.Dock = DockStyle.Fill
-        FormControl05.Controls.Add(FormControl07)
         FormControl08 = Make(Of Button)("FormControl08")
-        FormControl08.Tag = _splitContainer01
-        FormControl08.Dock = DockStyle.Fill
-        FormControl05.Controls.Add(FormControl08)
         FormControl09 = Make(Of Button)("FormControl09")
-        FormControl09.Tag = FormControl13
-        FormControl09.Dock = DockStyle.Fill
-        FormControl05.Controls.Add(FormControl09)
         FormControl10 = Make(Of Button)("FormControl10")
-        FormControl10.Tag = FormControl14
-        FormControl10.Dock = DockStyle.Fill
-        FormControl05.Controls.Add(FormControl10)
+        ' Each section button carries the page that it shows.
+        Dim sectionButtons() As Button = {FormControl06, FormControl07, FormControl08, FormControl09, FormControl10}
+        Dim sectionPages() As Control = {FormControl11, FormControl12, _splitContainer01, FormControl13, FormControl14}
+        For i = 0 To sectionButtons.Length - 1
+            sectionButtons(i).Tag = sectionPages(i)
+            sectionButtons(i).Dock = DockStyle.Fill
+            FormControl05.Controls.Add(sectionButtons(i))
+        Next
         For Each page As Control In {FormControl11, FormControl12, _splitContainer01, FormControl13, FormControl14, FormControl40}
             page.SetBounds(26, 120, 910, 500)
             Controls.Add(page)
