@@ -76,9 +76,7 @@ internal static class CameraModule
 
     internal static int GetSideSpin()
     {
-        // Returns 1 rather than 0, so callers get nonzero side spin even though backspin, axis and
-        // magnitude are all 0.
-        return 1;
+        return 0;
     }
 
     internal static int GetBackSpin()

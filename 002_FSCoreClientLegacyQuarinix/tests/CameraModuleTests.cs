@@ -44,6 +44,7 @@ public class CameraModuleTests
         CoreService.Shoot(Shot());
         Assert.Equal(EventTypes.SHOTINFO, CameraModule.CheckForEvent());
         Assert.Equal(new[] { 42.5f, -3.25f, 12.5f }, new[] { CameraModule.GetSpeed(), CameraModule.GetHAngle(), CameraModule.GetVAngle() });
+        Assert.Equal(new[] { 0, 0, 0 }, new[] { CameraModule.GetSideSpin(), CameraModule.GetBackSpin(), CameraModule.GetSpinMagnitude() });
     }
 
     [Fact]

@@ -129,8 +129,7 @@ namespace FSCoreClientLegacyQuarinix
                 // called only if the client reports that it is not already connected.
                 InitializeAndConnectClient(gtType);
 
-                // This logs false even though the method returns true on success.
-                _client.LogMessage($"InitializeCameras({(int)tmMode}, {(int)spSport}) => {false}");
+                _client.LogMessage($"InitializeCameras({(int)tmMode}, {(int)spSport}) => {true}");
                 // Clearing the last shot makes CheckForEvent and the Get accessors report nothing
                 // until a new shot is stored.
                 _lastShot = null;
