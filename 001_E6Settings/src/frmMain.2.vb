@@ -100,9 +100,7 @@ Partial Public Class frmMain
                 ' The stored times are refreshed whether the user answered Yes or No. A declined
                 ' change is therefore not asked about again, and the next prompt needs a newer
                 ' write.
-                _primaryLastWrite = File.GetLastWriteTime(_primaryFilePath)
-                _dateStamp01 = File.GetLastWriteTime(_configFilePath)
-                _dateStamp02 = File.GetLastWriteTime(_settingsFolder)
+                StoreWriteTimes()
 
                 ' The guard is cleared only after the new times are stored, so the next activation
                 ' compares against them.

@@ -172,6 +172,10 @@ Partial Class frmMain
         TrackBarGUI.TrackBarGUI.Changes.Clear()
         OptionSliderGUI.OptionSliderGUI.Changes.Clear()
         _extraChanges.Clear()
+        StoreWriteTimes()
+    End Sub
+
+    Private Sub StoreWriteTimes()
         _primaryLastWrite = System.IO.File.GetLastWriteTime(_primaryFilePath)
         _dateStamp01 = System.IO.File.GetLastWriteTime(_configFilePath)
         _dateStamp02 = System.IO.File.GetLastWriteTime(_settingsFolder)
