@@ -119,9 +119,10 @@ Module XmlHelper
         If xpath.Substring(0, 1) = "/" Then Return False
 
         Dim parts() As String = Split(xpath, "/")
+        Dim writer As XmlTextWriter = Nothing
 
         Try
-            Dim writer As XmlTextWriter = New XmlTextWriter(fileName, Text.Encoding.ASCII)
+            writer = New XmlTextWriter(fileName, Text.Encoding.ASCII)
             writer.WriteStartDocument()
 
             For i = 0 To parts.Length - 1
@@ -143,6 +144,11 @@ Module XmlHelper
 
             Return True
         Catch
+            ' A failed write closes and removes the file.
+            If writer IsNot Nothing Then
+                writer.Close()
+                IO.File.Delete(fileName)
+            End If
             Return False
         End Try
     End Function
@@ -187,9 +193,8 @@ Module XmlHelper
     End Function
 
     ''' <summary>
-    ''' For relative paths, ReadOrCreateXmlText first creates a missing node holding value. An equal
-    ''' result means nothing else to write. Otherwise, and always for paths starting with "/", only
-    ''' an existing first match is overwritten.
+    ''' For relative paths, ReadOrCreateXmlText first creates a missing node holding value. Then,
+    ''' and always for paths starting with "/", only an existing first match is overwritten.
     ''' </summary>
     Public Function TrySetXmlText(ByVal xpath As String, ByVal fileName As String, ByVal value As String, ByVal lowerCase As Boolean) As Boolean
 
@@ -198,7 +203,7 @@ Module XmlHelper
             value = value.ToLower
         End If
 
-        If xpath.Substring(0, 1) <> "/" AndAlso value = ReadOrCreateXmlText(xpath, fileName, value, lowerCase) Then Return True
+        If xpath.Substring(0, 1) <> "/" Then ReadOrCreateXmlText(xpath, fileName, value, lowerCase)
 
         Try
             Dim doc As New XmlDocument With {.XmlResolver = Nothing}
@@ -347,9 +352,9 @@ Module XmlHelper
             value = value.ToLower
         End If
 
-        ' SetXmlAttribute returns the stored value. Equality means the attribute was just created
-        ' with value or already held it. Otherwise it is overwritten below.
-        If xpath.Substring(0, 1) <> "/" AndAlso value = SetXmlAttribute(attributeName, xpath, fileName, value, lowerCase) Then Return True
+        ' SetXmlAttribute creates a missing attribute; its result does not prove that anything was
+        ' stored, so the attribute is set below in every case.
+        If xpath.Substring(0, 1) <> "/" Then SetXmlAttribute(attributeName, xpath, fileName, value, lowerCase)
 
         Try
             Dim doc As New XmlDocument With {.XmlResolver = Nothing}
@@ -360,10 +365,10 @@ Module XmlHelper
             If allMatches Then
                 Dim found As XmlNodeList = doc.SelectNodes(xpath)
 
-                If found IsNot Nothing Then
+                If found.Count > 0 Then
                     For Each node In found
                         ' A matched node without this attribute throws here, so the Catch returns
-                        ' False and nothing is saved.
+                        ' False and this loop saves nothing.
                         node.Attributes(attributeName).Value = value
                     Next
 
@@ -414,9 +419,7 @@ Module XmlHelper
             If node IsNot Nothing Then
                 Dim comment As XmlComment = doc.CreateComment(commentText)
 
-                ' InsertBefore on DocumentElement needs node to be a direct child of the root
-                ' element. Any deeper node throws, and False is returned.
-                doc.DocumentElement.InsertBefore(comment, node)
+                node.ParentNode.InsertBefore(comment, node)
                 doc.Save(fileName)
 
                 Return True

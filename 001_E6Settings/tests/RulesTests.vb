@@ -47,6 +47,7 @@ Public Class RulesTests
         Assert.Equal("d", XmlHelper.ReadOrCreateXmlText("a/c", _file, "d", False))
         Assert.True(XmlHelper.TrySetXmlText("a/b", _file, "w", False))
         Assert.Equal({"w", "d"}, {XmlHelper.ReadXmlText("a/b", _file, "", False, False), XmlHelper.ReadXmlText("a/c", _file, "", False, False)})
+        Assert.False(XmlHelper.TrySetXmlText("b/c", _file, "v", False))
     End Sub
 
     <Fact>
@@ -55,6 +56,8 @@ Public Class RulesTests
         Assert.Equal("1", XmlHelper.SetXmlAttribute("x", "a", _file, "2", False))
         Assert.Equal("3", XmlHelper.SetXmlAttribute("y", "a", _file, "3", False))
         Assert.True(XmlHelper.TrySetXmlAttribute("x", "a", _file, "4", False, False))
+        Assert.False(XmlHelper.TrySetXmlAttribute("x", "b/c", _file, "4", False, False))
+        Assert.False(XmlHelper.TrySetXmlAttribute("x", "/b", _file, "4", True, False))
         Assert.Equal({"4", "3"}, {XmlHelper.ReadXmlAttribute("x", "a", _file, "", False, False), XmlHelper.ReadXmlAttribute("y", "a", _file, "", False, False)})
     End Sub
 End Class
