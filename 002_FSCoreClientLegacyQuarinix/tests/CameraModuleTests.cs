@@ -33,6 +33,9 @@ public class CameraModuleTests
         Assert.Equal(1, CoreService.BoothDataRequests);
         Assert.Equal(lightOff, CoreService.GeneralMessages.Exists(m => m.Command == "ion3light" && m.Message == "off"));
         Assert.Equal(new[] { true }, CoreService.TrackingCommands);
+        Assert.True(CameraModule.InitializeCameras(TRACK_MODES.SINGLE, sport));
+        Assert.Equal(2, CoreService.BoothDataRequests);
+        Assert.Equal(new[] { true, true }, CoreService.TrackingCommands);
     }
 
     [Fact]

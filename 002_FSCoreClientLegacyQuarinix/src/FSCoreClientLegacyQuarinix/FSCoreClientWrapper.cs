@@ -6,6 +6,7 @@ using System.Collections.Generic;
 using Microsoft.Extensions.Logging;
 using System.Numerics;
 using System.IO;
+using System.Globalization;
 
 public enum TRACK_MODES
 {
@@ -356,7 +357,7 @@ namespace FSCoreClientLegacyQuarinix
                     // This branch runs only while no booth data has arrived, for example before
                     // the connect handshake has finished. A missing key makes ReadSettingFile
                     // throw, and that exception is logged and rethrown to the caller.
-                    double height = double.Parse(ReadSettingFile("ImageHeight"));
+                    double height = double.Parse(ReadSettingFile("ImageHeight"), CultureInfo.InvariantCulture);
                     // Booth data and the settings file hold the size as a decimal, and the result
                     // is that value times 100, truncated toward zero. For example, 2.345 gives
                     // 234.5, which is returned as 234.
@@ -394,7 +395,7 @@ namespace FSCoreClientLegacyQuarinix
                 SimBoothDataMessage data = _boothData;
                 if (data == null)
                 {
-                    double width = double.Parse(ReadSettingFile("ImageWidth"));
+                    double width = double.Parse(ReadSettingFile("ImageWidth"), CultureInfo.InvariantCulture);
                     retVal = (uint)(width * 100);
                 }
                 else
@@ -432,6 +433,8 @@ namespace FSCoreClientLegacyQuarinix
             coreClientOptions.SecretKey = "YOUR_SECRET_KEY";
             CoreClient newClient = new CoreClient(this, coreClientOptions);
             _client = newClient;
+            // The new client runs its own connect handshake.
+            _initializationFinished = false;
             ICoreClient client = newClient;
             // newClient was just constructed, so this check cannot fail.
             if (client == null)
@@ -505,7 +508,7 @@ namespace FSCoreClientLegacyQuarinix
         private void OnGeneralMessageReceived(object sender, ReceivedGeneralMessageEventArgs e)
         {
             _client.LogMessage($"OnGeneralMessageReceived: {e.Time}, {e.Type}, {e.Command}, {e.Message}");
-            // The handshake runs only once per wrapper. Only an authresponse whose message is
+            // The handshake runs only once per client. Only an authresponse whose message is
             // "connected" booth data, optionally turns the light off, starts tracking, and sets
             // the flag. Any later general message is only logged.
             if (!_initializationFinished)
