@@ -9,17 +9,14 @@ using Xunit;
 
 /// <summary>
 /// The jobs of CameraModule, as a game calls them, against the core-service stand-in. Each test
-/// starts with a new service and a wrapper whose one-time handshake has not run.
+/// starts with a new service and a wrapper that holds no booth data from an earlier test.
 /// </summary>
 public class CameraModuleTests
 {
     public CameraModuleTests()
     {
         CoreService.Reset();
-        foreach (var (name, value) in new (string, object)[] { ("_initializationFinished", false), ("_boothData", null) })
-        {
-            typeof(FSCoreClientWrapper).GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).SetValue(FSCoreClientWrapper.Instance, value);
-        }
+        typeof(FSCoreClientWrapper).GetField("_boothData", BindingFlags.NonPublic | BindingFlags.Instance).SetValue(FSCoreClientWrapper.Instance, null);
     }
 
     private static ShotMessage Shot() => new ShotMessage { Speed = 42.5f, HorizontalAngle = -3.25f, VerticalAngle = 12.5f };
