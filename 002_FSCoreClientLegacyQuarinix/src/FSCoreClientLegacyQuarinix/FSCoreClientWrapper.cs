@@ -130,7 +130,7 @@ namespace FSCoreClientLegacyQuarinix
                 // called only if the client reports that it is not already connected.
                 InitializeAndConnectClient(gtType);
 
-                _client.LogMessage($"InitializeCameras({(int)tmMode}, {(int)spSport}) => {true}");
+                _client.LogMessage($"InitializeCameras({(int)tmMode}, {(int)spSport}) => True");
                 // Clearing the last shot makes CheckForEvent and the Get accessors report nothing
                 // until a new shot is stored.
                 _lastShot = null;
@@ -138,11 +138,7 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient client = _client;
-                if (client != null)
-                {
-                    client.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
             }
             return retVal;
         }
@@ -160,11 +156,7 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient client = _client;
-                if (client != null)
-                {
-                    client.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
             }
         }
 
@@ -181,11 +173,7 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient client = _client;
-                if (client != null)
-                {
-                    client.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
         }
@@ -207,11 +195,7 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient client = _client;
-                if (client != null)
-                {
-                    client.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
             return retVal;
@@ -231,20 +215,12 @@ namespace FSCoreClientLegacyQuarinix
                 if (_lastShot != null)
                 {
                     retVal = EventTypes.SHOTINFO;
-                    ICoreClient client = _client;
-                    if (client != null)
-                    {
-                        client.LogMessage($"CheckForEvent() => {(int)EventTypes.SHOTINFO}");
-                    }
+                    _client?.LogMessage($"CheckForEvent() => {(int)EventTypes.SHOTINFO}");
                 }
             }
             catch (Exception ex)
             {
-                ICoreClient client = _client;
-                if (client != null)
-                {
-                    client.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
             return retVal;
@@ -267,18 +243,10 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient errorClient = _client;
-                if (errorClient != null)
-                {
-                    errorClient.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
-            ICoreClient client = _client;
-            if (client != null)
-            {
-                client.LogMessage($"GetSpeed() => {retVal}");
-            }
+            _client?.LogMessage($"GetSpeed() => {retVal}");
             return retVal;
         }
 
@@ -298,18 +266,10 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient errorClient = _client;
-                if (errorClient != null)
-                {
-                    errorClient.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
-            ICoreClient client = _client;
-            if (client != null)
-            {
-                client.LogMessage($"GetHAngle() => {retVal}");
-            }
+            _client?.LogMessage($"GetHAngle() => {retVal}");
             return retVal;
         }
 
@@ -329,18 +289,10 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient errorClient = _client;
-                if (errorClient != null)
-                {
-                    errorClient.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
-            ICoreClient client = _client;
-            if (client != null)
-            {
-                client.LogMessage($"GetVAngle() => {retVal}");
-            }
+            _client?.LogMessage($"GetVAngle() => {retVal}");
             return retVal;
         }
 
@@ -370,19 +322,11 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient errorClient = _client;
-                if (errorClient != null)
-                {
-                    errorClient.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
 
-            ICoreClient client = _client;
-            if (client != null)
-            {
-                client.LogMessage($"GetScreenHeight() => {retVal}");
-            }
+            _client?.LogMessage($"GetScreenHeight() => {retVal}");
             return retVal;
         }
 
@@ -405,44 +349,27 @@ namespace FSCoreClientLegacyQuarinix
             }
             catch (Exception ex)
             {
-                ICoreClient errorClient = _client;
-                if (errorClient != null)
-                {
-                    errorClient.LogMessage(ex.Message);
-                }
+                _client?.LogMessage(ex.Message);
                 throw;
             }
 
-            ICoreClient client = _client;
-            if (client != null)
-            {
-                client.LogMessage($"GetScreenWidth() => {retVal}");
-            }
+            _client?.LogMessage($"GetScreenWidth() => {retVal}");
             return retVal;
         }
 
         private void InitializeAndConnectClient(GameType gameType)
         {
             CoreClientOptions coreClientOptions = new CoreClientOptions();
-            List<TrackingSystemComponent> trackingComponents = new List<TrackingSystemComponent>();
-            trackingComponents.Add(TrackingSystemComponent.DualCameras);
-            coreClientOptions.TrackingComponents = trackingComponents;
+            coreClientOptions.TrackingComponents = new List<TrackingSystemComponent> { TrackingSystemComponent.DualCameras };
             coreClientOptions.ClientType = ClientType.Sim;
             coreClientOptions.GameType = gameType;
             coreClientOptions.GameVersion = "0.0.0.1";
             coreClientOptions.SecretKey = "YOUR_SECRET_KEY";
-            CoreClient newClient = new CoreClient(this, coreClientOptions);
-            _client = newClient;
+            _client = new CoreClient(this, coreClientOptions);
             // The new client runs its own connect handshake.
             _initializationFinished = false;
-            ICoreClient client = newClient;
-            // newClient was just constructed, so this check cannot fail.
-            if (client == null)
-            {
-                throw new ArgumentNullException("_client");
-            }
 
-            client.GeneralMessageReceived += OnGeneralMessageReceived;
+            _client.GeneralMessageReceived += OnGeneralMessageReceived;
             _client.ResponseMessageReceived += OnResponseMessageReceived;
             _client.ShotMessageReceived += OnShotMessageReceived;
             _client.ShotUpdateMessageReceived += OnShotUpdateMessageReceived;
@@ -461,7 +388,7 @@ namespace FSCoreClientLegacyQuarinix
         /// </summary>
         private GameType SportToGameType(SPORTS sport)
         {
-            GameType result = sport switch
+            return sport switch
             {
                 SPORTS.FS_GOLF => GameType.Golf,
                 SPORTS.FS_BASEBALL => GameType.Baseball,
@@ -472,8 +399,6 @@ namespace FSCoreClientLegacyQuarinix
                 SPORTS.FS_CRICKET => GameType.Baseball,
                 _ => GameType.Soccer,
             };
-
-            return result;
         }
 
         private string ReadSettingFile(string key)
@@ -489,11 +414,10 @@ namespace FSCoreClientLegacyQuarinix
                 string[] data = lines[i].Split(':');
                 if (data[0].Contains(key))
                 {
-                    char[] trimChars = new char[2] { ' ', ',' };
                     // The trim strips the padding space and the trailing comma that separate JSON
                     // members. Quotes are not trimmed, so a quoted value would later fail
                     // double.Parse.
-                    return data[1].Trim(trimChars);
+                    return data[1].Trim(' ', ',');
                 }
             }
 
@@ -513,13 +437,9 @@ namespace FSCoreClientLegacyQuarinix
             // the flag. Any later general message is only logged.
             if (!_initializationFinished)
             {
-                string text = "authresponse";
-                string text2 = e.Type.ToLower();
-                if (text2 == text)
+                if (e.Type.ToLower() == "authresponse")
                 {
-                    text = "connected";
-                    text2 = e.Message.ToLower();
-                    if (text2 == text)
+                    if (e.Message.ToLower() == "connected")
                     {
                         _client.RequestBoothDataMessage();
                         // The light-off message is sent for every game type except Soccer.
