@@ -16,7 +16,7 @@ Module AppUtils
     Public Function ParseDigits(ByVal text As String) As Integer
         Dim ch As String = String.Empty
         Dim digits As String = String.Empty
-        For i = 0 To Len(text) - 1 Step 1
+        For i = 0 To Len(text) - 1
 
             ch = text.Substring(i, 1)
             If IsNumeric(ch) Then
@@ -120,14 +120,14 @@ Module AppUtils
 
 
                 If Not folder.EndsWith("\") Then folder &= "\"
-                filePrefix = folder & prefix & ""
+                filePrefix = folder & prefix
 
             Else
 
 
                 folder = Application.ExecutablePath
                 folder = folder.Substring(0, folder.LastIndexOf("\")) & "\"
-                filePrefix = folder & prefix & ""
+                filePrefix = folder & prefix
             End If
 
             Dim index As Integer = 0

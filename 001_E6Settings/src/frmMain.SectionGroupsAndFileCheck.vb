@@ -83,17 +83,17 @@ Partial Public Class frmMain
     Private Sub CheckFilesChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         ' Check if any of the settings files has been updated
-        If Not _flag03 Then
+        If Not _checkingFiles Then
             ' Or, unlike OrElse, always evaluates all three reads. A missing path gives a fixed
             ' early default time instead of throwing, so a deleted file never counts as changed.
             If File.GetLastWriteTime(_primaryFilePath) > _primaryLastWrite Or
-               File.GetLastWriteTime(_configFilePath) > _dateStamp01 Or
-               File.GetLastWriteTime(_settingsFolder) > _dateStamp02 Then
+               File.GetLastWriteTime(_configFilePath) > _configLastWrite Or
+               File.GetLastWriteTime(_settingsXmlPath) > _settingsLastWrite Then
 
                 ' Closing the modal message box re-activates this form and raises Activated again.
                 ' Setting the guard first stops that nested call from prompting a second time for
                 ' the same change.
-                _flag03 = True
+                _checkingFiles = True
                 ' Only a Yes answer reloads. With No, the values in the editor stay as they are.
                 If MessageBox.Show(StringDecoder.ea(2043691369), StringDecoder.ea(2043691459), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then Call RefreshFileState()
 
@@ -104,7 +104,7 @@ Partial Public Class frmMain
 
                 ' The guard is cleared only after the new times are stored, so the next activation
                 ' compares against them.
-                _flag03 = False
+                _checkingFiles = False
             End If
         End If
 

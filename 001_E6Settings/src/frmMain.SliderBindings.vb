@@ -56,15 +56,15 @@ Partial Public Class frmMain
         FormControl17.InitParms(5, 1, 20, StringDecoder.ea(2043692805), StringDecoder.ea(2043696262), False, False)
         FormControl17.InitINI(StringDecoder.ea(2043692898), StringDecoder.ea(2043692805), StringDecoder.ea(2043692860), _primaryFilePath)
 
-        ' This attribute is read from the XML in _settingsFolder, not from _configFilePath, so the
+        ' This attribute is read from the XML in _settingsXmlPath, not from _configFilePath, so the
         ' switch is stored apart from the offsets it governs. Upper-casing makes the stored text
         ' match regardless of its case, but only if the value it is compared with on the next line
         ' is itself upper case.
-        Dim first = XmlHelper.ReadXmlAttribute(StringDecoder.ea(2043692836), StringDecoder.ea(2043692840), _settingsFolder, StringDecoder.ea(2043693047), False, False).ToUpper()
+        Dim gateValue = XmlHelper.ReadXmlAttribute(StringDecoder.ea(2043692836), StringDecoder.ea(2043692840), _settingsXmlPath, StringDecoder.ea(2043693047), False, False).ToUpper()
         ' In VB the second = is a comparison, not an assignment. So enbBtns is a Boolean, True
         ' only when the upper-cased attribute equals the expected text exactly. Any other stored
         ' value leaves it False and keeps every gated control below disabled.
-        Dim enbBtns = first = StringDecoder.ea(2043693055)
+        Dim enbBtns = gateValue = StringDecoder.ea(2043693055)
 
         ' Each display element gets a group of four controls in a fixed order: a first control, a
         ' second one gated by enbBtns, then the x-axis and y-axis offsets. All four pass the same
@@ -610,13 +610,7 @@ Partial Public Class frmMain
         ParameterTrackBar46.Visible = True
         ParameterTrackBar45.Enabled = True
 
-        ' The label text is joined from two parts before it is assigned, so FormControl64 is set
-        ' only once.
-        Dim lblText As String = StringDecoder.ea(2043692465)
-
-        lblText &= StringDecoder.ea(2043693798)
-
-        FormControl64.Text = lblText
+        FormControl64.Text = StringDecoder.ea(2043692465) & StringDecoder.ea(2043693798)
     End Sub
 
 

@@ -9,7 +9,7 @@ Partial Public Class frmMain
 #Region "Window Control"
     Private Sub ConfirmExitOnClose(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' While this flag is set, every close is cancelled, even with no pending changes.
-        If _flag01 Then
+        If _preventClose Then
             e.Cancel = True
             Exit Sub
         End If
@@ -83,7 +83,7 @@ Partial Public Class frmMain
     Private Sub LoadSettingsOnStartup(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         _appName = StringDecoder.ea(2043692562)
         _appVersion = StringDecoder.ea(2043692556)
-        FormControl01().Text = _appName.ToUpper + StringDecoder.ea(2043692592)
+        FormControl01.Text = _appName.ToUpper + StringDecoder.ea(2043692592)
         _commonDataFolder = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
         _commonDataFolder = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692576))  ' this is our directory
         ' Dir returns an empty string when the folder is missing. The common folder is made before
@@ -99,17 +99,15 @@ Partial Public Class frmMain
         ' The config file sits in the shared folder, not the app folder.
         _configFilePath = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692788))
         ' The settings XML that the gate, the lock and the activation check read.
-        _settingsFolder = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692774))
+        _settingsXmlPath = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692774))
         LoadSettingsOnStartup()
         RefreshFileState()
-        OnSectionSelected(FormControl08(), Nothing)
-        OnSectionMenuClicked(GetClickButton13(), Nothing)
-        Dim appTitleSource As String
-        appTitleSource = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692774))
+        OnSectionSelected(FormControl08, Nothing)
+        OnSectionMenuClicked(GetClickButton13, Nothing)
         ' The value read is lowercased, so its case does not matter.
-        If XmlHelper.ReadXmlText(StringDecoder.ea(2043692700), appTitleSource, StringDecoder.ea(2043692708), False, True).ToLower = StringDecoder.ea(2043692712) Then
-            SectionGroup12().Visible = True
-            FormControl03().Enabled = False
+        If XmlHelper.ReadXmlText(StringDecoder.ea(2043692700), _settingsXmlPath, StringDecoder.ea(2043692708), False, True).ToLower = StringDecoder.ea(2043692712) Then
+            SectionGroup12.Visible = True
+            FormControl03.Enabled = False
             Exit Sub
         End If
         _initialized = False

@@ -105,20 +105,20 @@ Partial Class frmMain
     ''' <summary>
     ''' These flags start False, the Boolean default.
     ''' </summary>
-    Private _flag01 As Boolean
+    Private _preventClose As Boolean
     Private _flag02 As Boolean
     Private _configFilePath As String
     ''' <summary>
     ''' This starts as an empty string rather than Nothing, unlike the other path fields. Length
     ''' checks and concatenation on it work before it is assigned.
     ''' </summary>
-    Private _settingsFolder As String = ""
+    Private _settingsXmlPath As String = ""
     ''' <summary>
-    ''' Both stamps hold DateTime.MinValue until assigned, the same as the last-write field above.
+    ''' Both hold DateTime.MinValue until assigned, the same as the last-write field above.
     ''' </summary>
-    Private _dateStamp01 As DateTime
-    Private _dateStamp02 As DateTime
-    Private _flag03 As Boolean
+    Private _configLastWrite As DateTime
+    Private _settingsLastWrite As DateTime
+    Private _checkingFiles As Boolean
 #End Region
 
 #Region " Methods "
@@ -177,8 +177,8 @@ Partial Class frmMain
 
     Private Sub StoreWriteTimes()
         _primaryLastWrite = System.IO.File.GetLastWriteTime(_primaryFilePath)
-        _dateStamp01 = System.IO.File.GetLastWriteTime(_configFilePath)
-        _dateStamp02 = System.IO.File.GetLastWriteTime(_settingsFolder)
+        _configLastWrite = System.IO.File.GetLastWriteTime(_configFilePath)
+        _settingsLastWrite = System.IO.File.GetLastWriteTime(_settingsXmlPath)
     End Sub
 
     Private Function OptionSliders() As IEnumerable(Of TrackBarGUI.TrackBarGUI)
