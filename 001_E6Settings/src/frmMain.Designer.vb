@@ -1,20 +1,20 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FormControl01 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents _splitContainer01 As System.Windows.Forms.SplitContainer
-    Friend WithEvents FormControl03 As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents _button02 As System.Windows.Forms.Button
-    Friend WithEvents FormControl05 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents FormControl06 As System.Windows.Forms.Button
-    Friend WithEvents FormControl07 As System.Windows.Forms.Button
-    Friend WithEvents FormControl08 As System.Windows.Forms.Button
-    Friend WithEvents FormControl09 As System.Windows.Forms.Button
-    Friend WithEvents FormControl10 As System.Windows.Forms.Button
-    Friend WithEvents FormControl11 As System.Windows.Forms.GroupBox
-    Friend WithEvents FormControl12 As System.Windows.Forms.GroupBox
-    Friend WithEvents FormControl13 As System.Windows.Forms.GroupBox
-    Friend WithEvents FormControl14 As System.Windows.Forms.GroupBox
+    Friend WithEvents tlpSections As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnSection1 As System.Windows.Forms.Button
+    Friend WithEvents btnSection2 As System.Windows.Forms.Button
+    Friend WithEvents btnSection3 As System.Windows.Forms.Button
+    Friend WithEvents btnSection4 As System.Windows.Forms.Button
+    Friend WithEvents btnSection5 As System.Windows.Forms.Button
+    Friend WithEvents grpSection1 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpSection2 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpSection4 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpSection5 As System.Windows.Forms.GroupBox
     Friend WithEvents _groupBox05 As System.Windows.Forms.GroupBox
     Friend WithEvents _groupBox06 As System.Windows.Forms.GroupBox
     Friend WithEvents FormControl17 As TrackBarGUI.TrackBarGUI
@@ -66,7 +66,7 @@ Partial Class frmMain
     Friend WithEvents _label11 As System.Windows.Forms.Label
     Friend WithEvents FormControl64 As System.Windows.Forms.Label
     Friend WithEvents _groupBox13 As System.Windows.Forms.GroupBox
-    Friend WithEvents FormControl66 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents _button11 As System.Windows.Forms.Button
     Friend WithEvents _button12 As System.Windows.Forms.Button
@@ -86,35 +86,35 @@ Partial Class frmMain
         Text = Name
         ClientSize = New Size(960, 740)
         KeyPreview = True
-        FormControl01 = Make(Of Label)("FormControl01")
-        FormControl01.Font = New Font(Font.FontFamily, 20)
-        FormControl05 = Make(Of TableLayoutPanel)("FormControl05")
-        FormControl05.ColumnCount = 5
+        lblTitle = Make(Of Label)("lblTitle")
+        lblTitle.Font = New Font(Font.FontFamily, 20)
+        tlpSections = Make(Of TableLayoutPanel)("tlpSections")
+        tlpSections.ColumnCount = 5
         For column = 1 To 5
-            FormControl05.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 20))
+            tlpSections.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 20))
         Next
         _splitContainer01 = Make(Of SplitContainer)("_splitContainer01")
         _splitContainer01.Panel1.AutoScroll = True
         _splitContainer01.Panel2.AutoScroll = True
-        FormControl11 = Make(Of GroupBox)("FormControl11")
-        FormControl12 = Make(Of GroupBox)("FormControl12")
-        FormControl13 = Make(Of GroupBox)("FormControl13")
-        FormControl14 = Make(Of GroupBox)("FormControl14")
+        grpSection1 = Make(Of GroupBox)("grpSection1")
+        grpSection2 = Make(Of GroupBox)("grpSection2")
+        grpSection4 = Make(Of GroupBox)("grpSection4")
+        grpSection5 = Make(Of GroupBox)("grpSection5")
         FormControl40 = Make(Of GroupBox)("FormControl40")
-        FormControl06 = Make(Of Button)("FormControl06")
-        FormControl07 = Make(Of Button)("FormControl07")
-        FormControl08 = Make(Of Button)("FormControl08")
-        FormControl09 = Make(Of Button)("FormControl09")
-        FormControl10 = Make(Of Button)("FormControl10")
+        btnSection1 = Make(Of Button)("btnSection1")
+        btnSection2 = Make(Of Button)("btnSection2")
+        btnSection3 = Make(Of Button)("btnSection3")
+        btnSection4 = Make(Of Button)("btnSection4")
+        btnSection5 = Make(Of Button)("btnSection5")
         ' Each section button carries the page that it shows.
-        Dim sectionButtons() As Button = {FormControl06, FormControl07, FormControl08, FormControl09, FormControl10}
-        Dim sectionPages() As Control = {FormControl11, FormControl12, _splitContainer01, FormControl13, FormControl14}
+        Dim sectionButtons() As Button = {btnSection1, btnSection2, btnSection3, btnSection4, btnSection5}
+        Dim sectionPages() As Control = {grpSection1, grpSection2, _splitContainer01, grpSection4, grpSection5}
         For i = 0 To sectionButtons.Length - 1
             sectionButtons(i).Tag = sectionPages(i)
             sectionButtons(i).Dock = DockStyle.Fill
-            FormControl05.Controls.Add(sectionButtons(i))
+            tlpSections.Controls.Add(sectionButtons(i))
         Next
-        For Each page As Control In {FormControl11, FormControl12, _splitContainer01, FormControl13, FormControl14, FormControl40}
+        For Each page As Control In {grpSection1, grpSection2, _splitContainer01, grpSection4, grpSection5, FormControl40}
             page.SetBounds(26, 120, 910, 500)
             Controls.Add(page)
         Next
@@ -124,102 +124,102 @@ Partial Class frmMain
         FormControl17 = Make(Of TrackBarGUI.TrackBarGUI)("FormControl17")
         _groupBox06 = Stack(Make(Of GroupBox)("_groupBox06"), FormControl18, FormControl17)
         nud_show = Make(Of TrackBarGUI.TrackBarGUI)("nud_show")
-        FormControl66 = Make(Of TrackBarGUI.TrackBarGUI)("FormControl66")
-        GetSliderControl02 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl02")
-        GetSliderControl01 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl01")
-        _groupBox13 = Stack(Make(Of GroupBox)("_groupBox13"), nud_show, FormControl66, GetSliderControl02, GetSliderControl01)
-        GetSliderControl06 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl06")
+        nud_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud_cn")
+        nud_x = Make(Of TrackBarGUI.TrackBarGUI)("nud_x")
+        nud_y = Make(Of TrackBarGUI.TrackBarGUI)("nud_y")
+        _groupBox13 = Stack(Make(Of GroupBox)("_groupBox13"), nud_show, nud_cn, nud_x, nud_y)
+        nud2_show = Make(Of TrackBarGUI.TrackBarGUI)("nud2_show")
         nud2_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud2_cn")
-        GetSliderControl04 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl04")
-        GetSliderControl03 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl03")
-        groupBox14 = Stack(Make(Of GroupBox)("groupBox14"), GetSliderControl06, nud2_cn, GetSliderControl04, GetSliderControl03)
-        GetSliderControl10 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl10")
+        nud2_x = Make(Of TrackBarGUI.TrackBarGUI)("nud2_x")
+        nud2_y = Make(Of TrackBarGUI.TrackBarGUI)("nud2_y")
+        groupBox14 = Stack(Make(Of GroupBox)("groupBox14"), nud2_show, nud2_cn, nud2_x, nud2_y)
+        nud3_show = Make(Of TrackBarGUI.TrackBarGUI)("nud3_show")
         nud3_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud3_cn")
-        GetSliderControl08 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl08")
-        GetSliderControl07 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl07")
-        groupBox15 = Stack(Make(Of GroupBox)("groupBox15"), GetSliderControl10, nud3_cn, GetSliderControl08, GetSliderControl07)
-        GetSliderControl14 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl14")
-        GetSliderControl13 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl13")
-        GetSliderControl12 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl12")
-        GetSliderControl11 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl11")
-        groupBox16 = Stack(Make(Of GroupBox)("groupBox16"), GetSliderControl14, GetSliderControl13, GetSliderControl12, GetSliderControl11)
-        GetSliderControl18 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl18")
-        GetSliderControl17 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl17")
-        GetSliderControl16 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl16")
-        GetSliderControl15 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl15")
-        groupBox17 = Stack(Make(Of GroupBox)("groupBox17"), GetSliderControl18, GetSliderControl17, GetSliderControl16, GetSliderControl15)
-        GetSliderControl22 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl22")
-        GetSliderControl21 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl21")
+        nud3_x = Make(Of TrackBarGUI.TrackBarGUI)("nud3_x")
+        nud3_y = Make(Of TrackBarGUI.TrackBarGUI)("nud3_y")
+        groupBox15 = Stack(Make(Of GroupBox)("groupBox15"), nud3_show, nud3_cn, nud3_x, nud3_y)
+        nud4_show = Make(Of TrackBarGUI.TrackBarGUI)("nud4_show")
+        nud4_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud4_cn")
+        nud4_x = Make(Of TrackBarGUI.TrackBarGUI)("nud4_x")
+        nud4_y = Make(Of TrackBarGUI.TrackBarGUI)("nud4_y")
+        groupBox16 = Stack(Make(Of GroupBox)("groupBox16"), nud4_show, nud4_cn, nud4_x, nud4_y)
+        nud5_show = Make(Of TrackBarGUI.TrackBarGUI)("nud5_show")
+        nud5_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud5_cn")
+        nud5_x = Make(Of TrackBarGUI.TrackBarGUI)("nud5_x")
+        nud5_y = Make(Of TrackBarGUI.TrackBarGUI)("nud5_y")
+        groupBox17 = Stack(Make(Of GroupBox)("groupBox17"), nud5_show, nud5_cn, nud5_x, nud5_y)
+        nud6_show = Make(Of TrackBarGUI.TrackBarGUI)("nud6_show")
+        nud6_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud6_cn")
         nud6_x = Make(Of TrackBarGUI.TrackBarGUI)("nud6_x")
-        GetSliderControl19 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl19")
-        groupBox18 = Stack(Make(Of GroupBox)("groupBox18"), GetSliderControl22, GetSliderControl21, nud6_x, GetSliderControl19)
+        nud6_y = Make(Of TrackBarGUI.TrackBarGUI)("nud6_y")
+        groupBox18 = Stack(Make(Of GroupBox)("groupBox18"), nud6_show, nud6_cn, nud6_x, nud6_y)
         nud7_show = Make(Of TrackBarGUI.TrackBarGUI)("nud7_show")
-        GetSliderControl25 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl25")
-        GetSliderControl24 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl24")
-        GetSliderControl23 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl23")
-        groupBox19 = Stack(Make(Of GroupBox)("groupBox19"), nud7_show, GetSliderControl25, GetSliderControl24, GetSliderControl23)
+        nud7_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud7_cn")
+        nud7_x = Make(Of TrackBarGUI.TrackBarGUI)("nud7_x")
+        nud7_y = Make(Of TrackBarGUI.TrackBarGUI)("nud7_y")
+        groupBox19 = Stack(Make(Of GroupBox)("groupBox19"), nud7_show, nud7_cn, nud7_x, nud7_y)
         nud8_show = Make(Of TrackBarGUI.TrackBarGUI)("nud8_show")
-        GetSliderControl29 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl29")
-        GetSliderControl28 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl28")
-        GetSliderControl27 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl27")
-        groupBox20 = Stack(Make(Of GroupBox)("groupBox20"), nud8_show, GetSliderControl29, GetSliderControl28, GetSliderControl27)
+        nud8_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud8_cn")
+        nud8_x = Make(Of TrackBarGUI.TrackBarGUI)("nud8_x")
+        nud8_y = Make(Of TrackBarGUI.TrackBarGUI)("nud8_y")
+        groupBox20 = Stack(Make(Of GroupBox)("groupBox20"), nud8_show, nud8_cn, nud8_x, nud8_y)
         nud9_show = Make(Of TrackBarGUI.TrackBarGUI)("nud9_show")
-        GetSliderControl33 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl33")
-        GetSliderControl32 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl32")
-        GetSliderControl31 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl31")
-        groupBox21 = Stack(Make(Of GroupBox)("groupBox21"), nud9_show, GetSliderControl33, GetSliderControl32, GetSliderControl31)
-        ParameterTrackBar03 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar03")
-        ParameterTrackBar02 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar02")
-        ParameterTrackBar01 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar01")
-        GetSliderControl35 = Make(Of TrackBarGUI.TrackBarGUI)("GetSliderControl35")
-        groupBox22 = Stack(Make(Of GroupBox)("groupBox22"), ParameterTrackBar03, ParameterTrackBar02, ParameterTrackBar01, GetSliderControl35)
-        ParameterTrackBar07 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar07")
+        nud9_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud9_cn")
+        nud9_x = Make(Of TrackBarGUI.TrackBarGUI)("nud9_x")
+        nud9_y = Make(Of TrackBarGUI.TrackBarGUI)("nud9_y")
+        groupBox21 = Stack(Make(Of GroupBox)("groupBox21"), nud9_show, nud9_cn, nud9_x, nud9_y)
+        nud10_show = Make(Of TrackBarGUI.TrackBarGUI)("nud10_show")
+        nud10_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud10_cn")
+        nud10_x = Make(Of TrackBarGUI.TrackBarGUI)("nud10_x")
+        nud10_y = Make(Of TrackBarGUI.TrackBarGUI)("nud10_y")
+        groupBox22 = Stack(Make(Of GroupBox)("groupBox22"), nud10_show, nud10_cn, nud10_x, nud10_y)
+        nud11_show = Make(Of TrackBarGUI.TrackBarGUI)("nud11_show")
         nud11_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud11_cn")
-        ParameterTrackBar05 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar05")
-        ParameterTrackBar04 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar04")
-        SectionGroup01 = Stack(Make(Of GroupBox)("SectionGroup01"), ParameterTrackBar07, nud11_cn, ParameterTrackBar05, ParameterTrackBar04)
-        ParameterTrackBar11 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar11")
+        nud11_x = Make(Of TrackBarGUI.TrackBarGUI)("nud11_x")
+        nud11_y = Make(Of TrackBarGUI.TrackBarGUI)("nud11_y")
+        SectionGroup01 = Stack(Make(Of GroupBox)("SectionGroup01"), nud11_show, nud11_cn, nud11_x, nud11_y)
+        nud12_show = Make(Of TrackBarGUI.TrackBarGUI)("nud12_show")
         nud12_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud12_cn")
-        ParameterTrackBar09 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar09")
-        ParameterTrackBar08 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar08")
-        SectionGroup02 = Stack(Make(Of GroupBox)("SectionGroup02"), ParameterTrackBar11, nud12_cn, ParameterTrackBar09, ParameterTrackBar08)
-        ParameterTrackBar15 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar15")
-        ParameterTrackBar14 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar14")
-        ParameterTrackBar13 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar13")
-        ParameterTrackBar12 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar12")
-        SectionGroup03 = Stack(Make(Of GroupBox)("SectionGroup03"), ParameterTrackBar15, ParameterTrackBar14, ParameterTrackBar13, ParameterTrackBar12)
-        ParameterTrackBar19 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar19")
-        ParameterTrackBar18 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar18")
-        ParameterTrackBar17 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar17")
-        ParameterTrackBar16 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar16")
-        SectionGroup04 = Stack(Make(Of GroupBox)("SectionGroup04"), ParameterTrackBar19, ParameterTrackBar18, ParameterTrackBar17, ParameterTrackBar16)
-        ParameterTrackBar23 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar23")
+        nud12_x = Make(Of TrackBarGUI.TrackBarGUI)("nud12_x")
+        nud12_y = Make(Of TrackBarGUI.TrackBarGUI)("nud12_y")
+        SectionGroup02 = Stack(Make(Of GroupBox)("SectionGroup02"), nud12_show, nud12_cn, nud12_x, nud12_y)
+        nud13_show = Make(Of TrackBarGUI.TrackBarGUI)("nud13_show")
+        nud13_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud13_cn")
+        nud13_x = Make(Of TrackBarGUI.TrackBarGUI)("nud13_x")
+        nud13_y = Make(Of TrackBarGUI.TrackBarGUI)("nud13_y")
+        SectionGroup03 = Stack(Make(Of GroupBox)("SectionGroup03"), nud13_show, nud13_cn, nud13_x, nud13_y)
+        nud14_show = Make(Of TrackBarGUI.TrackBarGUI)("nud14_show")
+        nud14_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud14_cn")
+        nud14_x = Make(Of TrackBarGUI.TrackBarGUI)("nud14_x")
+        nud14_y = Make(Of TrackBarGUI.TrackBarGUI)("nud14_y")
+        SectionGroup04 = Stack(Make(Of GroupBox)("SectionGroup04"), nud14_show, nud14_cn, nud14_x, nud14_y)
+        nud18_show = Make(Of TrackBarGUI.TrackBarGUI)("nud18_show")
         nud18_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud18_cn")
-        ParameterTrackBar21 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar21")
-        ParameterTrackBar20 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar20")
-        SectionGroup05 = Stack(Make(Of GroupBox)("SectionGroup05"), ParameterTrackBar23, nud18_cn, ParameterTrackBar21, ParameterTrackBar20)
+        nud18_x = Make(Of TrackBarGUI.TrackBarGUI)("nud18_x")
+        nud18_y = Make(Of TrackBarGUI.TrackBarGUI)("nud18_y")
+        SectionGroup05 = Stack(Make(Of GroupBox)("SectionGroup05"), nud18_show, nud18_cn, nud18_x, nud18_y)
         nud17_show = Make(Of TrackBarGUI.TrackBarGUI)("nud17_show")
-        ParameterTrackBar26 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar26")
-        ParameterTrackBar25 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar25")
+        nud17_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud17_cn")
+        nud17_x = Make(Of TrackBarGUI.TrackBarGUI)("nud17_x")
         nud17_y = Make(Of TrackBarGUI.TrackBarGUI)("nud17_y")
-        SectionGroup06 = Stack(Make(Of GroupBox)("SectionGroup06"), nud17_show, ParameterTrackBar26, ParameterTrackBar25, nud17_y)
-        ParameterTrackBar31 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar31")
-        ParameterTrackBar30 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar30")
-        ParameterTrackBar29 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar29")
-        ParameterTrackBar28 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar28")
-        SectionGroup07 = Stack(Make(Of GroupBox)("SectionGroup07"), ParameterTrackBar31, ParameterTrackBar30, ParameterTrackBar29, ParameterTrackBar28)
-        ParameterTrackBar35 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar35")
-        ParameterTrackBar34 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar34")
+        SectionGroup06 = Stack(Make(Of GroupBox)("SectionGroup06"), nud17_show, nud17_cn, nud17_x, nud17_y)
+        nud16_show = Make(Of TrackBarGUI.TrackBarGUI)("nud16_show")
+        nud16_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud16_cn")
+        nud16_x = Make(Of TrackBarGUI.TrackBarGUI)("nud16_x")
+        nud16_y = Make(Of TrackBarGUI.TrackBarGUI)("nud16_y")
+        SectionGroup07 = Stack(Make(Of GroupBox)("SectionGroup07"), nud16_show, nud16_cn, nud16_x, nud16_y)
+        nud15_show = Make(Of TrackBarGUI.TrackBarGUI)("nud15_show")
+        nud15_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud15_cn")
         nud15_x = Make(Of TrackBarGUI.TrackBarGUI)("nud15_x")
-        ParameterTrackBar32 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar32")
-        SectionGroup08 = Stack(Make(Of GroupBox)("SectionGroup08"), ParameterTrackBar35, ParameterTrackBar34, nud15_x, ParameterTrackBar32)
-        ParameterTrackBar36 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar36")
+        nud15_y = Make(Of TrackBarGUI.TrackBarGUI)("nud15_y")
+        SectionGroup08 = Stack(Make(Of GroupBox)("SectionGroup08"), nud15_show, nud15_cn, nud15_x, nud15_y)
+        nud19_x = Make(Of TrackBarGUI.TrackBarGUI)("nud19_x")
         nud19_cn = Make(Of TrackBarGUI.TrackBarGUI)("nud19_cn")
-        ParameterTrackBar38 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar38")
+        nud19_show = Make(Of TrackBarGUI.TrackBarGUI)("nud19_show")
         CaptionLabel01 = Make(Of Label)("CaptionLabel01")
-        ParameterTrackBar39 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar39")
+        nud19_y = Make(Of TrackBarGUI.TrackBarGUI)("nud19_y")
         CaptionLabel02 = Make(Of Label)("CaptionLabel02")
-        SectionGroup09 = Stack(Make(Of GroupBox)("SectionGroup09"), ParameterTrackBar36, nud19_cn, ParameterTrackBar38, CaptionLabel01, ParameterTrackBar39, CaptionLabel02)
+        SectionGroup09 = Stack(Make(Of GroupBox)("SectionGroup09"), nud19_x, nud19_cn, nud19_show, CaptionLabel01, nud19_y, CaptionLabel02)
         ParameterTrackBar40 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar40")
         CaptionLabel03 = Make(Of Label)("CaptionLabel03")
         ParameterTrackBar41 = Make(Of TrackBarGUI.TrackBarGUI)("ParameterTrackBar41")
@@ -250,10 +250,10 @@ Partial Class frmMain
         button25 = Make(Of Button)("button25")
         button26 = Make(Of Button)("button26")
         button27 = Make(Of Button)("button27")
-        GetClickButton13 = Make(Of Button)("GetClickButton13")
+        button28 = Make(Of Button)("button28")
         button29 = Make(Of Button)("button29")
         button30 = Make(Of Button)("button30")
-        Dim menuButtons() As Button = {_button11, _button12, _button13, _button14, _button15, _button16, button17, button18, button19, button20, button21, button22, button23, button24, button25, button26, button27, GetClickButton13, button29, button30}
+        Dim menuButtons() As Button = {_button11, _button12, _button13, _button14, _button15, _button16, button17, button18, button19, button20, button21, button22, button23, button24, button25, button26, button27, button28, button29, button30}
         Dim menuGroups() As GroupBox = {_groupBox13, groupBox14, groupBox15, groupBox16, groupBox17, groupBox18, groupBox19, groupBox20, groupBox21, groupBox22, SectionGroup01, SectionGroup02, SectionGroup03, SectionGroup04, SectionGroup05, SectionGroup06, SectionGroup07, SectionGroup08, SectionGroup09, SectionGroup10}
         For i = 0 To menuButtons.Length - 1
             menuButtons(i).Tag = menuGroups(i)
@@ -267,9 +267,9 @@ Partial Class frmMain
         SectionGroup12 = Stack(Make(Of GroupBox)("SectionGroup12"), CaptionLabel04)
         SectionGroup12.Location = New Point(26, 652)
         SectionGroup12.Visible = False
-        FormControl03 = Make(Of Button)("FormControl03")
-        FormControl03.SetBounds(836, 665, 100, 30)
-        Controls.AddRange({FormControl01, FormControl05, FormControl64, SectionGroup12, FormControl03})
+        btnSave = Make(Of Button)("btnSave")
+        btnSave.SetBounds(836, 665, 100, 30)
+        Controls.AddRange({lblTitle, tlpSections, FormControl64, SectionGroup12, btnSave})
         ResumeLayout(False)
     End Sub
 

@@ -12,60 +12,60 @@ Partial Class frmMain
     Friend WithEvents button25 As System.Windows.Forms.Button
     Friend WithEvents button26 As System.Windows.Forms.Button
     Friend WithEvents button27 As System.Windows.Forms.Button
-    Friend WithEvents GetClickButton13 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl01 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl02 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents button28 As System.Windows.Forms.Button
+    Friend WithEvents nud_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents button29 As System.Windows.Forms.Button
     Friend WithEvents button30 As System.Windows.Forms.Button
     Friend WithEvents groupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents button31 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl03 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl04 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud2_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud2_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud2_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl06 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud2_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox15 As System.Windows.Forms.GroupBox
     Friend WithEvents button32 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl07 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl08 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud3_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud3_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud3_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl10 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud3_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox16 As System.Windows.Forms.GroupBox
     Friend WithEvents button33 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl11 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl12 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl13 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl14 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud4_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud4_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud4_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud4_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox17 As System.Windows.Forms.GroupBox
     Friend WithEvents button34 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl15 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl16 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl17 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl18 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud5_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud5_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud5_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud5_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox18 As System.Windows.Forms.GroupBox
     Friend WithEvents button35 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl19 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud6_y As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud6_x As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl21 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl22 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud6_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud6_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox19 As System.Windows.Forms.GroupBox
     Friend WithEvents button36 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl23 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl24 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl25 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud7_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud7_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud7_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud7_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox20 As System.Windows.Forms.GroupBox
     Friend WithEvents button37 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl27 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl28 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl29 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud8_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud8_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud8_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud8_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox21 As System.Windows.Forms.GroupBox
     Friend WithEvents button38 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl31 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl32 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents GetSliderControl33 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud9_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud9_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud9_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud9_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents groupBox22 As System.Windows.Forms.GroupBox
     Friend WithEvents button39 As System.Windows.Forms.Button
-    Friend WithEvents GetSliderControl35 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud10_y As TrackBarGUI.TrackBarGUI
 End Class

@@ -3,63 +3,63 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ParameterTrackBar01 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar02 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar03 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud10_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud10_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud10_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup01 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton01 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar04 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar05 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud11_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud11_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud11_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar07 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud11_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup02 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton02 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar08 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar09 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud12_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud12_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud12_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar11 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud12_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup03 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton03 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar12 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar13 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar14 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar15 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud13_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud13_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud13_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud13_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup04 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton04 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar16 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar17 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar18 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar19 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud14_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud14_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud14_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud14_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup05 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton05 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar20 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar21 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud18_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud18_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud18_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar23 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud18_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup06 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton06 As System.Windows.Forms.Button
     Friend WithEvents nud17_y As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar25 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar26 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud17_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud17_cn As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud17_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup07 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton07 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar28 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar29 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar30 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar31 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud16_y As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud16_x As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud16_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud16_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup08 As System.Windows.Forms.GroupBox
     Friend WithEvents ActionButton08 As System.Windows.Forms.Button
-    Friend WithEvents ParameterTrackBar32 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud15_y As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud15_x As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar34 As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar35 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud15_cn As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud15_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents SectionGroup09 As System.Windows.Forms.GroupBox
-    Friend WithEvents ParameterTrackBar36 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud19_x As TrackBarGUI.TrackBarGUI
     Friend WithEvents nud19_cn As TrackBarGUI.TrackBarGUI
-    Friend WithEvents ParameterTrackBar38 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud19_show As TrackBarGUI.TrackBarGUI
     Friend WithEvents CaptionLabel01 As System.Windows.Forms.Label
-    Friend WithEvents ParameterTrackBar39 As TrackBarGUI.TrackBarGUI
+    Friend WithEvents nud19_y As TrackBarGUI.TrackBarGUI
     Friend WithEvents CaptionLabel02 As System.Windows.Forms.Label
     Friend WithEvents ActionButton09 As System.Windows.Forms.Button
     Friend WithEvents SectionGroup10 As System.Windows.Forms.GroupBox

@@ -12,35 +12,35 @@ Partial Public Class frmMain
         DoubleBuffered = True
         ' Positions and sizes are in pixels and replace whatever the designer set, each time the
         ' form loads.
-        FormControl01.Location = New Point(116, 9)
-        FormControl01.Size = New Size(827, 44)
+        lblTitle.Location = New Point(116, 9)
+        lblTitle.Size = New Size(827, 44)
 
-        FormControl05.Location = New Point(26, 73)
-        FormControl05.Size = New Size(856, 39)
+        tlpSections.Location = New Point(26, 73)
+        tlpSections.Size = New Size(856, 39)
 
         ' Starting state: these controls begin disabled, and the next block also hides them.
-        FormControl11.Enabled = False
-        FormControl12.Enabled = False
-        FormControl13.Enabled = False
-        ' FormControl14 is enabled here but hidden just below, so it takes no input until
+        grpSection1.Enabled = False
+        grpSection2.Enabled = False
+        grpSection4.Enabled = False
+        ' grpSection5 is enabled here but hidden just below, so it takes no input until
         ' something makes it visible.
-        FormControl14.Enabled = True
+        grpSection5.Enabled = True
         FormControl40.Enabled = False
         SectionGroup10.Enabled = True
 
         ' A hidden control is neither drawn nor given input, whatever its Enabled value.
-        FormControl11.Visible = False
-        FormControl12.Visible = False
-        FormControl13.Visible = False
-        FormControl14.Visible = False
+        grpSection1.Visible = False
+        grpSection2.Visible = False
+        grpSection4.Visible = False
+        grpSection5.Visible = False
         FormControl40.Visible = False
-        FormControl09.Enabled = False
+        btnSection4.Enabled = False
 
-        FormControl10.Enabled = False
-        ' Of this block, only FormControl08 starts enabled.
-        FormControl08.Enabled = True
-        FormControl07.Enabled = False
-        FormControl06.Enabled = False
+        btnSection5.Enabled = False
+        ' Of this block, only btnSection3 starts enabled.
+        btnSection3.Enabled = True
+        btnSection2.Enabled = False
+        btnSection1.Enabled = False
 
         ' Arguments follow the same order as the offset controls below, where -25 and 25 are the
         ' bounds. Here the bounds are 0 to 300, and the leading 0 sits at the lower end of that
@@ -77,36 +77,36 @@ Partial Public Class frmMain
         nud_show.Visible = True
         nud_show.Enabled = True
 
-        FormControl66.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        FormControl66.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
+        nud_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
 
-        FormControl66.Visible = True
+        nud_cn.Visible = True
         ' Only the second control of each group follows enbBtns. The first control and the x and y
         ' offsets of the same group are always enabled here. Every group below repeats this rule,
         ' so a new group needs the same line.
-        FormControl66.Enabled = enbBtns
+        nud_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl02.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
         ' Each offset spans -25 to 25 with 0 as the leading value, so a control can move its
         ' element up to 25 steps either side of centre. For example, -25 and 25 are the two
         ' extremes and 0 is the middle.
-        GetSliderControl02.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl02.Visible = True
-        GetSliderControl02.Enabled = True
+        nud_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
+        nud_x.Visible = True
+        nud_x.Enabled = True
 
         'y-axis
-        GetSliderControl01.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl01.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl01.Visible = True
-        GetSliderControl01.Enabled = True
+        nud_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697878), StringDecoder.ea(2043692960), _configFilePath)
+        nud_y.Visible = True
+        nud_y.Enabled = True
 
-        GetSliderControl06.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud2_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
         ' Second group, in the same four-role order as the first. Its element key is shared by all
         ' four of its controls.
-        GetSliderControl06.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697700), StringDecoder.ea(2043692932), _configFilePath)
-        GetSliderControl06.Visible = True
-        GetSliderControl06.Enabled = True
+        nud2_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697700), StringDecoder.ea(2043692932), _configFilePath)
+        nud2_show.Visible = True
+        nud2_show.Enabled = True
 
         nud2_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
         nud2_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697700), StringDecoder.ea(2043692960), _configFilePath)
@@ -116,23 +116,23 @@ Partial Public Class frmMain
         nud2_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl04.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl04.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697700), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl04.Visible = True
-        GetSliderControl04.Enabled = True
+        nud2_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud2_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697700), StringDecoder.ea(2043692960), _configFilePath)
+        nud2_x.Visible = True
+        nud2_x.Enabled = True
 
         'y-axis
-        GetSliderControl03.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl03.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697700), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl03.Visible = True
-        GetSliderControl03.Enabled = True
+        nud2_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud2_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697700), StringDecoder.ea(2043692960), _configFilePath)
+        nud2_y.Visible = True
+        nud2_y.Enabled = True
 
-        GetSliderControl10.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud3_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
         ' Here, as in most groups, only the first control passes its own third InitINI argument.
         ' Its three partners share one value with the other groups.
-        GetSliderControl10.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697674), StringDecoder.ea(2043692141), _configFilePath)
-        GetSliderControl10.Visible = True
-        GetSliderControl10.Enabled = True
+        nud3_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697674), StringDecoder.ea(2043692141), _configFilePath)
+        nud3_show.Visible = True
+        nud3_show.Enabled = True
 
         nud3_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
         nud3_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697674), StringDecoder.ea(2043692960), _configFilePath)
@@ -141,79 +141,79 @@ Partial Public Class frmMain
         nud3_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl08.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl08.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697674), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl08.Visible = True
-        GetSliderControl08.Enabled = True
+        nud3_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud3_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697674), StringDecoder.ea(2043692960), _configFilePath)
+        nud3_x.Visible = True
+        nud3_x.Enabled = True
 
         'y-axis
-        GetSliderControl07.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl07.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697674), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl07.Visible = True
-        GetSliderControl07.Enabled = True
+        nud3_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud3_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697674), StringDecoder.ea(2043692960), _configFilePath)
+        nud3_y.Visible = True
+        nud3_y.Enabled = True
 
-        GetSliderControl14.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl14.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697688), StringDecoder.ea(2043692141), _configFilePath)
-        GetSliderControl14.Visible = True
-        GetSliderControl14.Enabled = True
+        nud4_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud4_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697688), StringDecoder.ea(2043692141), _configFilePath)
+        nud4_show.Visible = True
+        nud4_show.Enabled = True
 
-        GetSliderControl13.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl13.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
+        nud4_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud4_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl13.Visible = True
-        GetSliderControl13.Enabled = enbBtns
+        nud4_cn.Visible = True
+        nud4_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl12.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl12.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl12.Visible = True
-        GetSliderControl12.Enabled = True
+        nud4_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud4_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
+        nud4_x.Visible = True
+        nud4_x.Enabled = True
 
         'y-axis
-        GetSliderControl11.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl11.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl11.Visible = True
-        GetSliderControl11.Enabled = True
+        nud4_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud4_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697688), StringDecoder.ea(2043692960), _configFilePath)
+        nud4_y.Visible = True
+        nud4_y.Enabled = True
 
 
         ' Fifth group. Its first control has a third InitINI argument not used by any other group.
-        GetSliderControl18.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl18.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697774), StringDecoder.ea(2043692048), _configFilePath)
+        nud5_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud5_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697774), StringDecoder.ea(2043692048), _configFilePath)
 
 
-        GetSliderControl18.Visible = True
-        GetSliderControl18.Enabled = True
+        nud5_show.Visible = True
+        nud5_show.Enabled = True
 
-        GetSliderControl17.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl17.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
+        nud5_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud5_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl17.Visible = True
-        GetSliderControl17.Enabled = enbBtns
+        nud5_cn.Visible = True
+        nud5_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl16.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl16.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl16.Visible = True
-        GetSliderControl16.Enabled = True
+        nud5_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud5_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
+        nud5_x.Visible = True
+        nud5_x.Enabled = True
 
         'y-axis
-        GetSliderControl15.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl15.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl15.Visible = True
-        GetSliderControl15.Enabled = True
+        nud5_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud5_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697774), StringDecoder.ea(2043692960), _configFilePath)
+        nud5_y.Visible = True
+        nud5_y.Enabled = True
 
-        GetSliderControl22.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl22.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697788), StringDecoder.ea(2043692059), _configFilePath)
+        nud6_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud6_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697788), StringDecoder.ea(2043692059), _configFilePath)
 
 
-        GetSliderControl22.Visible = True
-        GetSliderControl22.Enabled = True
+        nud6_show.Visible = True
+        nud6_show.Enabled = True
 
-        GetSliderControl21.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl21.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697788), StringDecoder.ea(2043692960), _configFilePath)
+        nud6_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud6_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697788), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl21.Visible = True
-        GetSliderControl21.Enabled = enbBtns
+        nud6_cn.Visible = True
+        nud6_cn.Enabled = enbBtns
 
         'x-axis
         nud6_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
@@ -222,10 +222,10 @@ Partial Public Class frmMain
         nud6_x.Enabled = True
 
         'y-axis
-        GetSliderControl19.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl19.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697788), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl19.Visible = True
-        GetSliderControl19.Enabled = True
+        nud6_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud6_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697788), StringDecoder.ea(2043692960), _configFilePath)
+        nud6_y.Visible = True
+        nud6_y.Enabled = True
 
 
         nud7_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
@@ -235,23 +235,23 @@ Partial Public Class frmMain
         nud7_show.Visible = True
         nud7_show.Enabled = True
 
-        GetSliderControl25.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl25.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
+        nud7_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud7_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl25.Visible = True
-        GetSliderControl25.Enabled = enbBtns
+        nud7_cn.Visible = True
+        nud7_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl24.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl24.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl24.Visible = True
-        GetSliderControl24.Enabled = True
+        nud7_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud7_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
+        nud7_x.Visible = True
+        nud7_x.Enabled = True
 
         'y-axis
-        GetSliderControl23.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl23.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl23.Visible = True
-        GetSliderControl23.Enabled = True
+        nud7_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud7_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697730), StringDecoder.ea(2043692960), _configFilePath)
+        nud7_y.Visible = True
+        nud7_y.Enabled = True
 
         nud8_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
         nud8_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043697744), StringDecoder.ea(2043692046), _configFilePath)
@@ -260,77 +260,77 @@ Partial Public Class frmMain
         nud8_show.Visible = True
         nud8_show.Enabled = True
 
-        GetSliderControl29.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl29.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
+        nud8_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud8_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl29.Visible = True
-        GetSliderControl29.Enabled = enbBtns
+        nud8_cn.Visible = True
+        nud8_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl28.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl28.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl28.Visible = True
-        GetSliderControl28.Enabled = True
+        nud8_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud8_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
+        nud8_x.Visible = True
+        nud8_x.Enabled = True
 
         'y-axis
-        GetSliderControl27.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl27.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl27.Visible = True
-        GetSliderControl27.Enabled = True
+        nud8_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud8_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043697744), StringDecoder.ea(2043692960), _configFilePath)
+        nud8_y.Visible = True
+        nud8_y.Enabled = True
 
         nud9_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
         nud9_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696550), StringDecoder.ea(2043692046), _configFilePath)
         nud9_show.Visible = True
         nud9_show.Enabled = True
 
-        GetSliderControl33.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl33.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
+        nud9_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud9_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
 
-        GetSliderControl33.Visible = True
-        GetSliderControl33.Enabled = enbBtns
+        nud9_cn.Visible = True
+        nud9_cn.Enabled = enbBtns
 
         'x-axis
-        GetSliderControl32.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl32.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl32.Visible = True
-        GetSliderControl32.Enabled = True
+        nud9_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud9_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
+        nud9_x.Visible = True
+        nud9_x.Enabled = True
 
         'y-axis
-        GetSliderControl31.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl31.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl31.Visible = True
-        GetSliderControl31.Enabled = True
+        nud9_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud9_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696550), StringDecoder.ea(2043692960), _configFilePath)
+        nud9_y.Visible = True
+        nud9_y.Enabled = True
 
         ' Groups keep the four-role order even where the control names switch to the
         ' ParameterTrackBar series. Go by the InitINI arguments, not the names, to see which role
         ' a control fills.
-        ParameterTrackBar03.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar03.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696564), StringDecoder.ea(2043692046), _configFilePath)
-        ParameterTrackBar03.Visible = True
-        ParameterTrackBar03.Enabled = True
+        nud10_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud10_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696564), StringDecoder.ea(2043692046), _configFilePath)
+        nud10_show.Visible = True
+        nud10_show.Enabled = True
 
-        ParameterTrackBar02.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar02.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
+        nud10_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud10_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar02.Visible = True
-        ParameterTrackBar02.Enabled = enbBtns
+        nud10_cn.Visible = True
+        nud10_cn.Enabled = enbBtns
 
         'x-axis
-        ParameterTrackBar01.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar01.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar01.Visible = True
-        ParameterTrackBar01.Enabled = True
+        nud10_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud10_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
+        nud10_x.Visible = True
+        nud10_x.Enabled = True
 
         'y-axis
-        GetSliderControl35.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        GetSliderControl35.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
-        GetSliderControl35.Visible = True
-        GetSliderControl35.Enabled = True
+        nud10_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud10_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696564), StringDecoder.ea(2043692960), _configFilePath)
+        nud10_y.Visible = True
+        nud10_y.Enabled = True
 
-        ParameterTrackBar07.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar07.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696538), StringDecoder.ea(2043692046), _configFilePath)
-        ParameterTrackBar07.Visible = True
-        ParameterTrackBar07.Enabled = True
+        nud11_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud11_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696538), StringDecoder.ea(2043692046), _configFilePath)
+        nud11_show.Visible = True
+        nud11_show.Enabled = True
 
         nud11_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
         nud11_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696538), StringDecoder.ea(2043692960), _configFilePath)
@@ -339,22 +339,22 @@ Partial Public Class frmMain
         nud11_cn.Enabled = enbBtns
 
         'x-axis
-        ParameterTrackBar05.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar05.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696538), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar05.Visible = True
-        ParameterTrackBar05.Enabled = True
+        nud11_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud11_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696538), StringDecoder.ea(2043692960), _configFilePath)
+        nud11_x.Visible = True
+        nud11_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar04.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar04.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696538), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar04.Visible = True
-        ParameterTrackBar04.Enabled = True
+        nud11_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud11_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696538), StringDecoder.ea(2043692960), _configFilePath)
+        nud11_y.Visible = True
+        nud11_y.Enabled = True
 
 
-        ParameterTrackBar11.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar11.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696616), StringDecoder.ea(2043692046), _configFilePath)
-        ParameterTrackBar11.Visible = True
-        ParameterTrackBar11.Enabled = True
+        nud12_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud12_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696616), StringDecoder.ea(2043692046), _configFilePath)
+        nud12_show.Visible = True
+        nud12_show.Enabled = True
 
         nud12_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
         nud12_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696616), StringDecoder.ea(2043692960), _configFilePath)
@@ -363,78 +363,78 @@ Partial Public Class frmMain
         nud12_cn.Enabled = enbBtns
 
         'x-axis
-        ParameterTrackBar09.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar09.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696616), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar09.Visible = True
-        ParameterTrackBar09.Enabled = True
+        nud12_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud12_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696616), StringDecoder.ea(2043692960), _configFilePath)
+        nud12_x.Visible = True
+        nud12_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar08.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar08.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696616), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar08.Visible = True
-        ParameterTrackBar08.Enabled = True
+        nud12_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud12_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696616), StringDecoder.ea(2043692960), _configFilePath)
+        nud12_y.Visible = True
+        nud12_y.Enabled = True
 
-        ParameterTrackBar15.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar15.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696638), StringDecoder.ea(2043692046), _configFilePath)
-        ParameterTrackBar15.Visible = True
-        ParameterTrackBar15.Enabled = True
+        nud13_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud13_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696638), StringDecoder.ea(2043692046), _configFilePath)
+        nud13_show.Visible = True
+        nud13_show.Enabled = True
 
-        ParameterTrackBar14.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar14.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696638), StringDecoder.ea(2043692960), _configFilePath)
+        nud13_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud13_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696638), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar14.Visible = True
-        ParameterTrackBar14.Enabled = enbBtns
+        nud13_cn.Visible = True
+        nud13_cn.Enabled = enbBtns
 
 
         'x-axis
-        ParameterTrackBar13.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar13.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696638), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar13.Visible = True
-        ParameterTrackBar13.Enabled = True
+        nud13_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud13_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696638), StringDecoder.ea(2043692960), _configFilePath)
+        nud13_x.Visible = True
+        nud13_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar12.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud13_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
         ' The third InitINI argument of this y-axis control differs from the one the other y-axis
         ' offsets share.
-        ParameterTrackBar12.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696638), StringDecoder.ea(2043692081), _configFilePath)
-        ParameterTrackBar12.Visible = True
-        ParameterTrackBar12.Enabled = True
+        nud13_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696638), StringDecoder.ea(2043692081), _configFilePath)
+        nud13_y.Visible = True
+        nud13_y.Enabled = True
 
 
-        ParameterTrackBar19.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar19.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696588), StringDecoder.ea(2043692059), _configFilePath)
-        ParameterTrackBar19.Visible = True
-        ParameterTrackBar19.Enabled = True
+        nud14_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud14_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696588), StringDecoder.ea(2043692059), _configFilePath)
+        nud14_show.Visible = True
+        nud14_show.Enabled = True
 
-        ParameterTrackBar18.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar18.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
+        nud14_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud14_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar18.Visible = True
-        ParameterTrackBar18.Enabled = enbBtns
+        nud14_cn.Visible = True
+        nud14_cn.Enabled = enbBtns
 
 
         'x-axis
-        ParameterTrackBar17.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar17.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar17.Visible = True
-        ParameterTrackBar17.Enabled = True
+        nud14_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud14_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
+        nud14_x.Visible = True
+        nud14_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar16.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar16.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar16.Visible = True
-        ParameterTrackBar16.Enabled = True
+        nud14_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud14_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696588), StringDecoder.ea(2043692960), _configFilePath)
+        nud14_y.Visible = True
+        nud14_y.Enabled = True
 
-        ParameterTrackBar35.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar35.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696594), StringDecoder.ea(2043692081), _configFilePath)
-        ParameterTrackBar35.Visible = True
-        ParameterTrackBar35.Enabled = True
+        nud15_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud15_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696594), StringDecoder.ea(2043692081), _configFilePath)
+        nud15_show.Visible = True
+        nud15_show.Enabled = True
 
-        ParameterTrackBar34.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar34.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696594), StringDecoder.ea(2043692960), _configFilePath)
+        nud15_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud15_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696594), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar34.Visible = True
-        ParameterTrackBar34.Enabled = enbBtns
+        nud15_cn.Visible = True
+        nud15_cn.Enabled = enbBtns
 
 
         'x-axis
@@ -444,53 +444,53 @@ Partial Public Class frmMain
         nud15_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar32.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar32.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696594), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar32.Visible = True
-        ParameterTrackBar32.Enabled = True
+        nud15_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud15_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696594), StringDecoder.ea(2043692960), _configFilePath)
+        nud15_y.Visible = True
+        nud15_y.Enabled = True
 
 
-        ParameterTrackBar31.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar31.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696425), StringDecoder.ea(2043692081), _configFilePath)
-        ParameterTrackBar31.Visible = True
-        ParameterTrackBar31.Enabled = True
+        nud16_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud16_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696425), StringDecoder.ea(2043692081), _configFilePath)
+        nud16_show.Visible = True
+        nud16_show.Enabled = True
 
-        ParameterTrackBar30.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar30.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
+        nud16_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud16_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar30.Visible = True
-        ParameterTrackBar30.Enabled = enbBtns
+        nud16_cn.Visible = True
+        nud16_cn.Enabled = enbBtns
 
 
         'x-axis
-        ParameterTrackBar29.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar29.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar29.Visible = True
-        ParameterTrackBar29.Enabled = True
+        nud16_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud16_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
+        nud16_x.Visible = True
+        nud16_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar28.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar28.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar28.Visible = True
-        ParameterTrackBar28.Enabled = True
+        nud16_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud16_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043696425), StringDecoder.ea(2043692960), _configFilePath)
+        nud16_y.Visible = True
+        nud16_y.Enabled = True
 
         nud17_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
         nud17_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043696416), StringDecoder.ea(2043692068), _configFilePath)
         nud17_show.Visible = True
         nud17_show.Enabled = True
 
-        ParameterTrackBar26.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar26.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696416), StringDecoder.ea(2043692960), _configFilePath)
+        nud17_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
+        nud17_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043696416), StringDecoder.ea(2043692960), _configFilePath)
 
-        ParameterTrackBar26.Visible = True
-        ParameterTrackBar26.Enabled = enbBtns
+        nud17_cn.Visible = True
+        nud17_cn.Enabled = enbBtns
 
 
         'x-axis
-        ParameterTrackBar25.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar25.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696416), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar25.Visible = True
-        ParameterTrackBar25.Enabled = True
+        nud17_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud17_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043696416), StringDecoder.ea(2043692960), _configFilePath)
+        nud17_x.Visible = True
+        nud17_x.Enabled = True
 
         'y-axis
         nud17_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
@@ -501,10 +501,10 @@ Partial Public Class frmMain
 
         ' In this group, all four controls pass the same third InitINI argument, the first control
         ' included.
-        ParameterTrackBar23.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar23.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar23.Visible = True
-        ParameterTrackBar23.Enabled = True
+        nud18_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, True)
+        nud18_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
+        nud18_show.Visible = True
+        nud18_show.Enabled = True
 
         nud18_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, True)
         nud18_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
@@ -514,25 +514,25 @@ Partial Public Class frmMain
 
 
         'x-axis
-        ParameterTrackBar21.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar21.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar21.Visible = True
-        ParameterTrackBar21.Enabled = True
+        nud18_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, True)
+        nud18_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
+        nud18_x.Visible = True
+        nud18_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar20.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
-        ParameterTrackBar20.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
-        ParameterTrackBar20.Visible = True
-        ParameterTrackBar20.Enabled = True
+        nud18_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, True)
+        nud18_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043699055), StringDecoder.ea(2043692960), _configFilePath)
+        nud18_y.Visible = True
+        nud18_y.Enabled = True
 
         ' This last group differs from the others. Its InitParms calls end with False, and InitINI
         ' gets a constant string where the other groups pass _configFilePath. Its third InitINI
         ' argument is also the same value passed fifth to InitParms. Its four values are therefore
         ' kept apart from the offsets above.
-        ParameterTrackBar38.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, False)
-        ParameterTrackBar38.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
-        ParameterTrackBar38.Visible = True
-        ParameterTrackBar38.Enabled = True
+        nud19_show.InitParms(0, -25, 25, StringDecoder.ea(2043693027), StringDecoder.ea(2043696262), False, False)
+        nud19_show.InitINI(StringDecoder.ea(2043692947), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
+        nud19_show.Visible = True
+        nud19_show.Enabled = True
 
         nud19_cn.InitParms(0, -25, 25, StringDecoder.ea(2043692943), StringDecoder.ea(2043696262), False, False)
         nud19_cn.InitINI(StringDecoder.ea(2043692991), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
@@ -542,16 +542,16 @@ Partial Public Class frmMain
         nud19_cn.Enabled = enbBtns
 
         'x-axis
-        ParameterTrackBar36.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, False)
-        ParameterTrackBar36.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
-        ParameterTrackBar36.Visible = True
-        ParameterTrackBar36.Enabled = True
+        nud19_x.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, False)
+        nud19_x.InitINI(StringDecoder.ea(2043692123), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
+        nud19_x.Visible = True
+        nud19_x.Enabled = True
 
         'y-axis
-        ParameterTrackBar39.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, False)
-        ParameterTrackBar39.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
-        ParameterTrackBar39.Visible = True
-        ParameterTrackBar39.Enabled = True
+        nud19_y.InitParms(0, -25, 25, StringDecoder.ea(2043692107), StringDecoder.ea(2043696262), False, False)
+        nud19_y.InitINI(StringDecoder.ea(2043692132), StringDecoder.ea(2043692079), StringDecoder.ea(2043696262), StringDecoder.ea(2043692241))
+        nud19_y.Visible = True
+        nud19_y.Enabled = True
 
         ' From here the controls stand alone rather than in groups of four. Each has its own label
         ' and its own element key, but all of them pass the same first InitINI argument as the
@@ -600,7 +600,7 @@ Partial Public Class frmMain
         ' overlap.
         SectionGroup11.BringToFront()
 
-        ' Like the group starting at ParameterTrackBar38, this control ends InitParms with False
+        ' Like the group starting at nud19_show, this control ends InitParms with False
         ' and stores to the same constant string instead of _configFilePath. Its first InitINI
         ' argument matches none of the group roles above.
         ParameterTrackBar46.InitParms(0, -25, 25, StringDecoder.ea(2043692970), StringDecoder.ea(2043696262), False, False)

@@ -83,7 +83,7 @@ Partial Public Class frmMain
     Private Sub LoadSettingsOnStartup(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         _appName = StringDecoder.ea(2043692562)
         _appVersion = StringDecoder.ea(2043692556)
-        FormControl01.Text = _appName.ToUpper + StringDecoder.ea(2043692592)
+        lblTitle.Text = _appName.ToUpper + StringDecoder.ea(2043692592)
         _commonDataFolder = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
         _commonDataFolder = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692576))  ' this is our directory
         ' Dir returns an empty string when the folder is missing. The common folder is made before
@@ -102,12 +102,12 @@ Partial Public Class frmMain
         _settingsXmlPath = Path.Combine(_commonDataFolder, StringDecoder.ea(2043692774))
         LoadSettingsOnStartup()
         RefreshFileState()
-        OnSectionSelected(FormControl08, Nothing)
-        OnSectionMenuClicked(GetClickButton13, Nothing)
+        OnSectionSelected(btnSection3, Nothing)
+        OnSectionMenuClicked(button28, Nothing)
         ' The value read is lowercased, so its case does not matter.
         If XmlHelper.ReadXmlText(StringDecoder.ea(2043692700), _settingsXmlPath, StringDecoder.ea(2043692708), False, True).ToLower = StringDecoder.ea(2043692712) Then
             SectionGroup12.Visible = True
-            FormControl03.Enabled = False
+            btnSave.Enabled = False
             Exit Sub
         End If
         _initialized = False

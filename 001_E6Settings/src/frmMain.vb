@@ -190,7 +190,7 @@ Partial Class frmMain
     ''' <summary>
     ''' The Save button: writes every pending value to its file, then reloads.
     ''' </summary>
-    Private Sub SaveChanges(ByVal sender As Object, ByVal e As EventArgs) Handles FormControl03.Click
+    Private Sub SaveChanges(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         For Each slider In OptionSliders()
             slider.SaveINI()
         Next
@@ -200,8 +200,8 @@ Partial Class frmMain
     ''' <summary>
     ''' Shows the page of the section button clicked and hides the other pages.
     ''' </summary>
-    Private Sub OnSectionSelected(ByVal sender As Object, ByVal e As EventArgs) Handles FormControl06.Click, FormControl07.Click, FormControl08.Click, FormControl09.Click, FormControl10.Click
-        For Each button As Control In FormControl05.Controls
+    Private Sub OnSectionSelected(ByVal sender As Object, ByVal e As EventArgs) Handles btnSection1.Click, btnSection2.Click, btnSection3.Click, btnSection4.Click, btnSection5.Click
+        For Each button As Control In tlpSections.Controls
             CType(button.Tag, Control).Visible = button Is sender
         Next
     End Sub

@@ -74,11 +74,11 @@ Public Class FormTests
         Assert.Equal({-25, 25}, {Slider(form.nud_show).Minimum, Slider(form.nud_show).Maximum})
         Assert.Equal({0, 300}, {Slider(form.FormControl18).Minimum, Slider(form.FormControl18).Maximum})
         Assert.Equal(StringDecoder.ea(2043693027), form.nud_show.Controls(1).Text)
-        Assert.Equal(StringDecoder.ea(2043692562).ToUpper & StringDecoder.ea(2043692592), form.FormControl01.Text)
+        Assert.Equal(StringDecoder.ea(2043692562).ToUpper & StringDecoder.ea(2043692592), form.lblTitle.Text)
         Assert.True(form._splitContainer01.Visible)
-        Assert.False(form.FormControl66.Enabled)
+        Assert.False(form.nud_cn.Enabled)
         Assert.False(form.SectionGroup12.Visible)
-        Assert.True(form.FormControl03.Enabled)
+        Assert.True(form.btnSave.Enabled)
     End Sub
 
     <Fact>
@@ -93,9 +93,9 @@ Public Class FormTests
     <Fact>
     Public Sub SectionButtonShowsItsPage()
         Dim form = Open()
-        form.FormControl06.Enabled = True
-        form.FormControl06.PerformClick()
-        Assert.True(form.FormControl11.Visible)
+        form.btnSection1.Enabled = True
+        form.btnSection1.PerformClick()
+        Assert.True(form.grpSection1.Visible)
         Assert.False(form._splitContainer01.Visible)
     End Sub
 
@@ -111,7 +111,7 @@ Public Class FormTests
     Public Sub SaveWritesThePendingValueAndARestartShowsIt()
         Dim form = Open()
         Slider(form.nud_show).Value = 7
-        form.FormControl03.PerformClick()
+        form.btnSave.PerformClick()
         Assert.Empty(TrackBarGUI.TrackBarGUI.Changes)
         Assert.Equal("7", AppUtils.ReadIniValue(StringDecoder.ea(2043692947), StringDecoder.ea(2043697878), "", ConfigFile))
         Assert.Equal("7", Shown(Open().nud_show))
@@ -149,14 +149,14 @@ Public Class FormTests
         IO.File.WriteAllText(SettingsXml, "<_2043692700>_2043692712</_2043692700>")
         Dim form = Open()
         Assert.True(form.SectionGroup12.Visible)
-        Assert.False(form.FormControl03.Enabled)
+        Assert.False(form.btnSave.Enabled)
     End Sub
 
     <Fact>
     Public Sub GateAttributeEnablesTheCnSliders()
         IO.File.WriteAllText(SettingsXml, "<_2043692840 _2043692836=""_2043693055"" />")
         Dim form = Open()
-        Assert.True(form.FormControl66.Enabled)
+        Assert.True(form.nud_cn.Enabled)
         Assert.True(form.nud19_cn.Enabled)
     End Sub
 End Class
