@@ -114,7 +114,7 @@ Partial Class frmMain
             sectionButtons(i).Dock = DockStyle.Fill
             tlpSections.Controls.Add(sectionButtons(i))
         Next
-        For Each page As Control In {grpSection1, grpSection2, _splitContainer01, grpSection4, grpSection5, FormControl40}
+        For Each page As Control In sectionPages.Append(FormControl40)
             page.SetBounds(26, 120, 910, 500)
             Controls.Add(page)
         Next
